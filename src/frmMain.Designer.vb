@@ -72,6 +72,8 @@ Partial Class frmMain
         Me.ColorWithAlpha11 = New BlueActivity.Controls.ColorWithAlpha()
         Me.ctxMnuRoster = New System.Windows.Forms.ContextMenu()
         Me.ctxMnuRosterChat = New System.Windows.Forms.MenuItem()
+        Me.ctxMnuRosterVcard = New System.Windows.Forms.MenuItem()
+        Me.ctxMnuRosterDelete = New System.Windows.Forms.MenuItem()
         Me.ils16 = New System.Windows.Forms.ImageList(Me.components)
         Me.agpChat = New BlueActivity.Controls.AlphaGradientPanel()
         Me.ColorWithAlpha12 = New BlueActivity.Controls.ColorWithAlpha()
@@ -593,12 +595,22 @@ Partial Class frmMain
         '
         'ctxMnuRoster
         '
-        Me.ctxMnuRoster.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.ctxMnuRosterChat})
+        Me.ctxMnuRoster.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.ctxMnuRosterChat, Me.ctxMnuRosterVcard, Me.ctxMnuRosterDelete})
         '
         'ctxMnuRosterChat
         '
         Me.ctxMnuRosterChat.Index = 0
         Me.ctxMnuRosterChat.Text = "Chat"
+        '
+        'ctxMnuRosterVcard
+        '
+        Me.ctxMnuRosterVcard.Index = 1
+        Me.ctxMnuRosterVcard.Text = "Profile"
+        '
+        'ctxMnuRosterDelete
+        '
+        Me.ctxMnuRosterDelete.Index = 2
+        Me.ctxMnuRosterDelete.Text = "Remove"
         '
         'ils16
         '
@@ -845,6 +857,8 @@ Partial Class frmMain
     Friend WithEvents lvwRoster As System.Windows.Forms.ListView
     Friend WithEvents ctxMnuRoster As System.Windows.Forms.ContextMenu
     Private WithEvents ctxMnuRosterChat As System.Windows.Forms.MenuItem
+    Private WithEvents ctxMnuRosterVcard As System.Windows.Forms.MenuItem
+    Private WithEvents ctxMnuRosterDelete As System.Windows.Forms.MenuItem
     Friend WithEvents ils16 As System.Windows.Forms.ImageList
     Friend WithEvents ilsRoster As System.Windows.Forms.ImageList
     Friend WithEvents rtfDebug As System.Windows.Forms.RichTextBox

@@ -169,6 +169,13 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
+    ''' Remembers where in the header the drag starts, as the offset from the cursor to the form.
+    ''' </summary>
+    Private Sub agpHeader_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mouse_offset = New Point(-e.X, -e.Y)
+    End Sub
+
+    ''' <summary>
     ''' Moves the borderless form by adding mouse_offset to the screen cursor position; with an
     ''' offset of (-30, -5) and the cursor at (400, 300), the form lands at (370, 295).
     ''' </summary>
@@ -403,7 +410,7 @@ Partial Public Class frmMain
     ''' contact with an index above 0 into the Online group, so 0 must stay the only offline value.
     ''' </summary>
     Private Function GetRosterImageIndex(ByVal pres As Presence) As Integer
-        If pres.Type = PresenceType.unsubscribed Then
+        If pres.Type = PresenceType.unsubscribed OrElse pres.Type = PresenceType.unavailable Then
             Return 0
         End If
         If pres.Type = PresenceType.subscribe Then
@@ -508,7 +515,7 @@ Partial Public Class frmMain
     End Sub
 
 #End Region
-    Private Sub ctxMnuRosterVcard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctxMnuRosterVcard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctxMnuRosterVcard.Click
         Dim itm As ListViewItem = Me.GetSelectedListViewItem()
 
         If itm IsNot Nothing Then
@@ -532,7 +539,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ctxMnuRosterDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ctxMnuRosterDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ctxMnuRosterDelete.Click
 
         Dim itm As ListViewItem = Me.GetSelectedListViewItem()
 
@@ -700,7 +707,7 @@ Partial Public Class frmMain
             Me.BeginInvoke(New ObjectHandler(AddressOf XmppCon_OnLogin), New Object() {sender})
         Else
 
-            Dim getVcard As New agsXMPP.protocol.iq.vcard.VcardIq(IqType.get, New Jid("exampleuser@chat.facebook.com"))
+            Dim getVcard As New agsXMPP.protocol.iq.vcard.VcardIq(IqType.get, New Jid(XmppCon.Username & "@" & XmppCon.Server))
             packetId = getVcard.Id
 
             XmppCon.IqGrabber.SendIq(getVcard, AddressOf VcardResult, Nothing)
