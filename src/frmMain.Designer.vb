@@ -276,7 +276,6 @@ Partial Class frmMain
         Me.SettingsToolStripMenuItem.Name = "SettingsToolStripMenuItem"
         Me.SettingsToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
         Me.SettingsToolStripMenuItem.Text = "&Settings"
-        Me.SettingsToolStripMenuItem.Visible = False
         '
         'LogToolStripMenuItem
         '
@@ -559,7 +558,6 @@ Partial Class frmMain
         Me.cboStatus.Name = "cboStatus"
         Me.cboStatus.Size = New System.Drawing.Size(57, 21)
         Me.cboStatus.TabIndex = 13
-        Me.cboStatus.Visible = False
         '
         'picPhoto
         '
