@@ -5,37 +5,61 @@ Imports agsXMPP
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Drives the program's forms as its UI thread would: each test runs on an STA thread of its own
-''' with a Windows Forms synchronization context, so it gets its own default frmMain.
+''' Drives the program's forms as its UI thread would: every test runs on one STA thread with a
+''' Windows Forms synchronization context, as the program has one UI thread (Mono's context posts
+''' to the thread that made the first one).
 ''' </summary>
 Module Ui
 
+    Private ReadOnly work As New Concurrent.BlockingCollection(Of Action)
+    Private uiThread As Thread
+
     Sub Run(ByVal body As Action)
+        If uiThread Is Nothing Then
+            uiThread = New Thread(
+                Sub()
+                    SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+                    For Each item As Action In work.GetConsumingEnumerable()
+                        item()
+                    Next
+                End Sub)
+            uiThread.IsBackground = True
+            uiThread.SetApartmentState(ApartmentState.STA)
+            uiThread.Start()
+        End If
         Dim failure As Exception = Nothing
-        Dim worker As New Thread(
-            Sub()
-                SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-                ResetSettings()
-                Try
-                    body()
-                Catch ex As Exception
-                    failure = ex
-                Finally
-                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                        f.Dispose()
-                    Next
-                    ' Mono leaves a tray icon disposed through its form's container to a finalizer
-                    ' that fails once the display is gone.
-                    For Each f As frmMain In mainForms
-                        GC.SuppressFinalize(f.trayNotifyIcon)
-                    Next
-                    Util.Forms.Clear()
-                End Try
-            End Sub)
-        worker.SetApartmentState(ApartmentState.STA)
-        worker.Start()
-        worker.Join()
+        Using done As New ManualResetEventSlim()
+            work.Add(
+                Sub()
+                    ResetSettings()
+                    Try
+                        body()
+                    Catch ex As Exception
+                        failure = ex
+                    Finally
+                        CloseAll()
+                        done.Set()
+                    End Try
+                End Sub)
+            done.Wait()
+        End Using
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>Signs out and closes every window that the test left open.</summary>
+    Private Sub CloseAll()
+        For Each f As frmMain In mainForms
+            If Not f.IsDisposed AndAlso Not f.ConnectToolStripMenuItem.Enabled Then f.DisconnectToolStripMenuItem.PerformClick()
+        Next
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.IsDisposed Then f.Dispose()
+        Next
+        ' Mono leaves a tray icon disposed through its form's container to a finalizer that
+        ' fails once the display is gone.
+        For Each f As frmMain In mainForms
+            GC.SuppressFinalize(f.trayNotifyIcon)
+        Next
+        Util.Forms.Clear()
     End Sub
 
     Sub ResetSettings()
@@ -161,6 +185,7 @@ Class Peer
         ' Opened off the UI thread, so that its events come on its own thread.
         Tasks.Task.Run(Sub() Connection.Open()).Wait()
         Assert.True(Ui.WaitFor(Function() Connection.Authenticated), user & " signed in")
+        Connection.SendMyPresence()
     End Sub
 
     Function WaitFor(Of T As Xml.Dom.Element)(ByVal match As Func(Of T, Boolean)) As T
