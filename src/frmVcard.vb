@@ -20,11 +20,12 @@ Public Class frmVcard
         End If
 
         ' Error replies leave the profile blank.
-        If iq.Type = agsXMPP.protocol.client.IqType.result AndAlso iq.Vcard IsNot Nothing Then
-            Me.lblFullname.Text = iq.Vcard.Fullname
-            Me.lblNickname.Text = iq.Vcard.Nickname
-            If iq.Vcard.Photo IsNot Nothing Then
-                Me.picPhoto.Image = iq.Vcard.Photo.Image
+        Dim vcard As agsXMPP.protocol.iq.vcard.Vcard = iq.Vcard
+        If iq.Type = agsXMPP.protocol.client.IqType.result AndAlso vcard IsNot Nothing Then
+            Me.lblFullname.Text = vcard.Fullname
+            Me.lblNickname.Text = vcard.Nickname
+            If vcard.Photo IsNot Nothing Then
+                Me.picPhoto.Image = vcard.Photo.Image
             End If
         End If
     End Sub

@@ -90,8 +90,7 @@ Namespace agsXMPP
             Try
                 client = New TcpClient(If(Environment.GetEnvironmentVariable("XMPP_CONNECT_SERVER"), Server), Port)
                 reader = New StanzaReader(client.GetStream())
-                Write(String.Format(StreamHeader, Server))
-                NextElement()
+                OpenStream()
                 Dim plain As String = Convert.ToBase64String(Encoding.UTF8.GetBytes(ChrW(0) & Username & ChrW(0) & Password))
                 Write("<auth xmlns='urn:ietf:params:xml:ns:xmpp-sasl' mechanism='PLAIN'>" & plain & "</auth>")
                 Dim answer As XElement = NextElement()
@@ -100,19 +99,10 @@ Namespace agsXMPP
                     Close()
                     Return
                 End If
-                Write(String.Format(StreamHeader, Server))
-                NextElement()
-                Dim bind As New IQ()
-                bind.Type = IqType.set
-                Dim bindName As XName = XName.Get("bind", "urn:ietf:params:xml:ns:xmpp-bind")
-                bind.Node.Add(New XElement(bindName, New XElement(bindName.Namespace + "resource", Resource)))
-                Send(bind)
-                NextElement()
-                Dim session As New IQ()
-                session.Type = IqType.set
-                session.Node.Add(New XElement(XName.Get("session", "urn:ietf:params:xml:ns:xmpp-session")))
-                Send(session)
-                NextElement()
+                OpenStream()
+                Dim bind As XName = XName.Get("bind", "urn:ietf:params:xml:ns:xmpp-bind")
+                SetAndRead(New XElement(bind, New XElement(bind.Namespace + "resource", Resource)))
+                SetAndRead(New XElement(XName.Get("session", "urn:ietf:params:xml:ns:xmpp-session")))
                 _Authenticated = True
                 Raise(Sub() RaiseEvent OnLogin(Me))
                 IqGrabber.SendIq(New RosterIq(), AddressOf RosterResult, Nothing)
@@ -126,6 +116,21 @@ Namespace agsXMPP
                 Raise(Sub() RaiseEvent OnError(Me, ex))
             End Try
             Shutdown()
+        End Sub
+
+        ''' <summary>Opens the XMPP stream (again after authentication) and reads its features.</summary>
+        Private Sub OpenStream()
+            Write(String.Format(StreamHeader, Server))
+            NextElement()
+        End Sub
+
+        ''' <summary>Sends an IQ set that carries child and reads the server's answer.</summary>
+        Private Sub SetAndRead(ByVal child As XElement)
+            Dim iq As New IQ()
+            iq.Type = IqType.set
+            iq.Node.Add(child)
+            Send(iq)
+            NextElement()
         End Sub
 
         ''' <summary>Closes the socket and raises OnClose, once for each Open.</summary>
@@ -179,7 +184,7 @@ Namespace agsXMPP
                     MessageGrabber.Handle(Me, msg)
                 Case "iq"
                     Dim iq As IQ = Xml.Dom.Element.Wrap(Of IQ)(stanza)
-                    If iq.Type = IqType.set AndAlso stanza.Element(XName.Get("query", RosterIq.Namespace)) IsNot Nothing Then
+                    If iq.Type = IqType.set AndAlso RosterQuery(iq) IsNot Nothing Then
                         RaiseRosterItems(iq)
                         Dim answer As New IQ()
                         answer.Id = iq.Id
@@ -198,12 +203,16 @@ Namespace agsXMPP
         End Sub
 
         Private Sub RaiseRosterItems(ByVal iq As IQ)
-            Dim query As XElement = iq.Node.Element(XName.Get("query", RosterIq.Namespace))
+            Dim query As XElement = RosterQuery(iq)
             If query Is Nothing Then Return
             For Each item As XElement In query.Elements(XName.Get("item", RosterIq.Namespace))
                 RaiseEvent OnRosterItem(Me, Xml.Dom.Element.Wrap(Of RosterItem)(item))
             Next
         End Sub
+
+        Friend Shared Function RosterQuery(ByVal iq As IQ) As XElement
+            Return iq.Node.Element(XName.Get("query", RosterIq.Namespace))
+        End Function
     End Class
 
     ''' <summary>Calls back for the messages of the contacts that it holds.</summary>
@@ -272,7 +281,7 @@ Namespace agsXMPP
         Public Sub RemoveRosterItem(ByVal jid As Jid)
             Dim iq As New RosterIq()
             iq.Type = IqType.set
-            iq.Node.Element(XName.Get("query", RosterIq.Namespace)).Add(New XElement(XName.Get("item", RosterIq.Namespace), New XAttribute("jid", jid.Bare), New XAttribute("subscription", "remove")))
+            XmppClientConnection.RosterQuery(iq).Add(New XElement(XName.Get("item", RosterIq.Namespace), New XAttribute("jid", jid.Bare), New XAttribute("subscription", "remove")))
             connection.Send(iq)
         End Sub
     End Class

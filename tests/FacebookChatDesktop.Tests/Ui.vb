@@ -150,7 +150,7 @@ Module Ui
         form.Show()
         WhenOpen(Of frmLogin)(
             Sub(login)
-                Find(Of TextBox)(login, "txtJid").Text = user
+                login.txtJid.Text = user
                 Find(Of TextBox)(login, "txtPassword").Text = user & "pass"
                 login.chkRememberMe.Checked = rememberMe
                 login.chkSignIn.Checked = automatically
