@@ -204,6 +204,14 @@ Partial Public Class frmMain
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Every way out closes this form first, so the tray icon is taken down while the display is
+    ''' still there.
+    ''' </summary>
+    Private Sub frmMain_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        trayNotifyIcon.Visible = False
+    End Sub
+
     Private Sub cboStatus_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboStatus.SelectedValueChanged
         If XmppCon.Authenticated Then
 
@@ -814,6 +822,7 @@ Partial Public Class frmMain
             ' the chat panes stay open.
             Me.ConnectToolStripMenuItem.Enabled = True
             Me.DisconnectToolStripMenuItem.Enabled = False
+            Me.cboStatus.SelectedIndex = -1
             Me.cboStatus.Text = "offline"
 
             Me.InitRosterListView()

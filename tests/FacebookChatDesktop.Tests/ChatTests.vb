@@ -205,15 +205,28 @@ Public Class ChatTests
     End Sub
 
     <Fact>
-    Sub DisconnectClosesPanesAndEmptiesTheRoster()
+    Sub DisconnectClosesPanesAndEmptiesTheRosterAndSigningInAgainIsSeen()
         Ui.Run(Sub()
-                   Dim form As frmMain = Ui.SignIn("alice")
-                   Ui.RosterItem(form, "bob").Selected = True
-                   form.DisconnectToolStripMenuItem.PerformClick()
-                   Assert.Empty(Util.Forms)
-                   Assert.True(Ui.WaitFor(Function() form.lvwRoster.Items.Count = 0 AndAlso form.ConnectToolStripMenuItem.Enabled))
-                   Assert.False(form.DisconnectToolStripMenuItem.Enabled)
-                   Assert.Equal("offline", Ui.Find(Of ComboBox)(form, "cboStatus").Text)
+                   Using peer As New Peer("carol")
+                       Dim form As frmMain = Ui.SignIn("alice")
+                       Ui.RosterItem(form, "bob").Selected = True
+                       form.DisconnectToolStripMenuItem.PerformClick()
+                       Assert.Empty(Util.Forms)
+                       Assert.True(Ui.WaitFor(Function() form.lvwRoster.Items.Count = 0 AndAlso form.ConnectToolStripMenuItem.Enabled))
+                       Assert.False(form.DisconnectToolStripMenuItem.Enabled)
+                       Dim status As ComboBox = Ui.Find(Of ComboBox)(form, "cboStatus")
+                       Assert.Equal("offline", status.Text)
+
+                       Dim alice As Func(Of Presence, Boolean) = Function(p) p.From.Bare = "alice@chat.facebook.com"
+                       Assert.NotNull(peer.WaitFor(Of Presence)(Function(p) alice(p) AndAlso p.Type = PresenceType.unavailable))
+                       Dim seen As Xml.Dom.Element = Nothing
+                       While peer.Received.TryDequeue(seen)
+                       End While
+                       Ui.SignIn("alice")
+                       Assert.NotNull(peer.WaitFor(Of Presence)(Function(p) alice(p) AndAlso p.Type = PresenceType.available))
+                       Assert.True(Ui.WaitFor(Function() Ui.RosterItem(form, "carol")?.Group Is form.lvwRoster.Groups(0)))
+                       Assert.Equal("online", status.Text)
+                   End Using
                End Sub)
     End Sub
 

@@ -85,6 +85,7 @@ Public Class WindowTests
                    form.Show()
                    form.ExitToolStripMenuItem.PerformClick()
                    Assert.True(form.IsDisposed)
+                   Assert.False(form.trayNotifyIcon.Visible)
                End Sub)
     End Sub
 
