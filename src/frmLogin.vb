@@ -1,12 +1,14 @@
 Option Explicit On
 
 Imports agsXMPP
+Imports System.Security.Cryptography
 
 
 Public Class frmLogin
     Inherits System.Windows.Forms.Form
 
     Private _connection As XmppClientConnection
+    Private _jidHadAt As Boolean
 
     Public Sub New(ByVal con As XmppClientConnection)
         MyBase.New()
@@ -19,8 +21,13 @@ Public Class frmLogin
         If My.Settings.Username IsNot Nothing Then
             Me.txtJid.Text = My.Settings.Username
         End If
-        If My.Settings.Password IsNot Nothing Then
-            Me.txtPassword.Text = My.Settings.Password
+        ' The remembered password is kept encrypted for this user; one saved in plain text by an
+        ' earlier version can't be read back and is left to be typed again.
+        If Not String.IsNullOrEmpty(My.Settings.Password) Then
+            Try
+                Me.txtPassword.Text = System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(My.Settings.Password), Nothing, DataProtectionScope.CurrentUser))
+            Catch ex As Exception
+            End Try
         End If
         ' Remember me?
         If My.Settings.RememberMe = True Then
@@ -58,7 +65,7 @@ Public Class frmLogin
         ' Remember Me?
         If Me.chkRememberMe.CheckState = CheckState.Checked Then
             My.Settings.Username = Me.txtJid.Text
-            My.Settings.Password = Me.txtPassword.Text
+            My.Settings.Password = Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(Me.txtPassword.Text), Nothing, DataProtectionScope.CurrentUser))
         Else
             My.Settings.Username = Nothing
             My.Settings.Password = Nothing
@@ -84,12 +91,14 @@ Public Class frmLogin
     End Sub
 
     Private Sub txtJid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtJid.TextChanged
-        If Me.txtJid.Text.Contains("@") Then
+        ' Warns once when an @ comes in, not again on each later keystroke.
+        If Me.txtJid.Text.Contains("@") AndAlso Not _jidHadAt Then
             MsgBox("Your Facebook username IS NOT your e-mail." & vbNewLine & _
                    "If you don't know your username:" & vbNewLine & _
                    "1.Open your Internet browser" & vbNewLine & _
                    "2.Click the account menu at the top right of the page" & vbNewLine & _
                    "3.Choose Account Settings")
         End If
+        _jidHadAt = Me.txtJid.Text.Contains("@")
     End Sub
 End Class

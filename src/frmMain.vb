@@ -213,7 +213,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cboStatus_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboStatus.SelectedValueChanged
-        If XmppCon.Authenticated Then
+        If XmppCon IsNot Nothing AndAlso XmppCon.Authenticated Then
 
             ' "online" maps to ShowType.NONE, which is plain available presence; any other choice
             ' is sent as that ShowType, and the status bar then reads "Offline".

@@ -49,10 +49,12 @@ Public Class ChatTests
                    Dim first As frmMain = Ui.SignIn("bob", rememberMe:=True, automatically:=True)
                    first.DisconnectToolStripMenuItem.PerformClick()
                    first.Close()
+                   Assert.DoesNotContain("bobpass", Ui.Settings().Password)
 
                    Dim login As New frmLogin(New XmppClientConnection())
                    login.Show()
                    Assert.Equal("bob", login.txtJid.Text)
+                   Assert.Equal("bobpass", Ui.Find(Of TextBox)(login, "txtPassword").Text)
                    Assert.True(login.chkRememberMe.Checked AndAlso login.chkSignIn.Checked)
                    login.Close()
 
@@ -102,6 +104,8 @@ Public Class ChatTests
     Sub MyStatusReachesTheContact()
         Ui.Run(Sub()
                    Using peer As New Peer("bob")
+                       Ui.Main().Show()
+                       Ui.Find(Of ComboBox)(Ui.Main(), "cboStatus").SelectedItem = "away"
                        Dim form As frmMain = Ui.SignIn("alice")
                        Dim alice As Func(Of Presence, Boolean) = Function(p) p.From.Bare = "alice@chat.facebook.com"
                        Assert.NotNull(peer.WaitFor(Of Presence)(Function(p) alice(p) AndAlso p.Type = PresenceType.available AndAlso p.Show = ShowType.NONE))
