@@ -79,15 +79,15 @@ Partial Class frmMain
         Me.ColorWithAlpha12 = New BlueActivity.Controls.ColorWithAlpha()
         Me.ColorWithAlpha13 = New BlueActivity.Controls.ColorWithAlpha()
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.RestoreToolStripMenuIteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RestoreToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.AlwaysOnTopToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SettingsToolStripMenuItemClickToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TraySettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
         Me.RegisterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
         Me.AboutFacebookIntoDesktopToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.CloseToolStripMenuItemToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CloseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.trayNotifyIcon = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.agpLoading = New BlueActivity.Controls.AlphaGradientPanel()
         Me.ColorWithAlpha17 = New BlueActivity.Controls.ColorWithAlpha()
@@ -664,16 +664,16 @@ Partial Class frmMain
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RestoreToolStripMenuIteToolStripMenuItem, Me.ToolStripSeparator3, Me.AlwaysOnTopToolStripMenuItem, Me.SettingsToolStripMenuItemClickToolStripMenuItem, Me.ToolStripSeparator4, Me.RegisterToolStripMenuItem, Me.ToolStripSeparator5, Me.AboutFacebookIntoDesktopToolStripMenuItem, Me.CloseToolStripMenuItemToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RestoreToolStripMenuItem, Me.ToolStripSeparator3, Me.AlwaysOnTopToolStripMenuItem, Me.TraySettingsToolStripMenuItem, Me.ToolStripSeparator4, Me.RegisterToolStripMenuItem, Me.ToolStripSeparator5, Me.AboutFacebookIntoDesktopToolStripMenuItem, Me.CloseToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(156, 154)
         '
-        'RestoreToolStripMenuIteToolStripMenuItem
+        'RestoreToolStripMenuItem
         '
-        Me.RestoreToolStripMenuIteToolStripMenuItem.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
-        Me.RestoreToolStripMenuIteToolStripMenuItem.Name = "RestoreToolStripMenuIteToolStripMenuItem"
-        Me.RestoreToolStripMenuIteToolStripMenuItem.Size = New System.Drawing.Size(155, 22)
-        Me.RestoreToolStripMenuIteToolStripMenuItem.Text = "Minimize"
+        Me.RestoreToolStripMenuItem.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.RestoreToolStripMenuItem.Name = "RestoreToolStripMenuItem"
+        Me.RestoreToolStripMenuItem.Size = New System.Drawing.Size(155, 22)
+        Me.RestoreToolStripMenuItem.Text = "Minimize"
         '
         'ToolStripSeparator3
         '
@@ -687,12 +687,12 @@ Partial Class frmMain
         Me.AlwaysOnTopToolStripMenuItem.Size = New System.Drawing.Size(155, 22)
         Me.AlwaysOnTopToolStripMenuItem.Text = "Always on Top"
         '
-        'SettingsToolStripMenuItemClickToolStripMenuItem
+        'TraySettingsToolStripMenuItem
         '
-        Me.SettingsToolStripMenuItemClickToolStripMenuItem.Name = "SettingsToolStripMenuItemClickToolStripMenuItem"
-        Me.SettingsToolStripMenuItemClickToolStripMenuItem.Size = New System.Drawing.Size(155, 22)
-        Me.SettingsToolStripMenuItemClickToolStripMenuItem.Text = "Settings"
-        Me.SettingsToolStripMenuItemClickToolStripMenuItem.Visible = False
+        Me.TraySettingsToolStripMenuItem.Name = "TraySettingsToolStripMenuItem"
+        Me.TraySettingsToolStripMenuItem.Size = New System.Drawing.Size(155, 22)
+        Me.TraySettingsToolStripMenuItem.Text = "Settings"
+        Me.TraySettingsToolStripMenuItem.Visible = False
         '
         'ToolStripSeparator4
         '
@@ -716,11 +716,11 @@ Partial Class frmMain
         Me.AboutFacebookIntoDesktopToolStripMenuItem.Size = New System.Drawing.Size(155, 22)
         Me.AboutFacebookIntoDesktopToolStripMenuItem.Text = "About"
         '
-        'CloseToolStripMenuItemToolStripMenuItem
+        'CloseToolStripMenuItem
         '
-        Me.CloseToolStripMenuItemToolStripMenuItem.Name = "CloseToolStripMenuItemToolStripMenuItem"
-        Me.CloseToolStripMenuItemToolStripMenuItem.Size = New System.Drawing.Size(155, 22)
-        Me.CloseToolStripMenuItemToolStripMenuItem.Text = "Exit"
+        Me.CloseToolStripMenuItem.Name = "CloseToolStripMenuItem"
+        Me.CloseToolStripMenuItem.Size = New System.Drawing.Size(155, 22)
+        Me.CloseToolStripMenuItem.Text = "Exit"
         '
         'trayNotifyIcon
         '
@@ -882,14 +882,14 @@ Partial Class frmMain
     Friend WithEvents pbMinimize As System.Windows.Forms.PictureBox
     Friend WithEvents pbMaximize As System.Windows.Forms.PictureBox
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents RestoreToolStripMenuIteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RestoreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SettingsToolStripMenuItemClickToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TraySettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents RegisterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents AboutFacebookIntoDesktopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CloseToolStripMenuItemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AlwaysOnTopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents trayNotifyIcon As System.Windows.Forms.NotifyIcon
     Friend WithEvents agpLoading As BlueActivity.Controls.AlphaGradientPanel

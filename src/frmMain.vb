@@ -308,11 +308,11 @@ Partial Public Class frmMain
         If FormWindowState.Minimized = Me.WindowState Then
 
             Me.Hide()
-            RestoreToolStripMenuIteToolStripMenuItem.Text = "Restore"
+            RestoreToolStripMenuItem.Text = "Restore"
 
         Else
             Me.Show()
-            RestoreToolStripMenuIteToolStripMenuItem.Text = "Minimize"
+            RestoreToolStripMenuItem.Text = "Minimize"
         End If
 
     End Sub
@@ -332,15 +332,15 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub closeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItemToolStripMenuItem.Click
+    Private Sub closeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
         ' Exit when the menu is clicked
         Application.Exit()
     End Sub
 
-    Private Sub SettingsToolStripMenuItemClickToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItemClickToolStripMenuItem.Click
+    Private Sub TraySettingsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TraySettingsToolStripMenuItem.Click
     End Sub
 
-    Private Sub restoreToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RestoreToolStripMenuIteToolStripMenuItem.Click
+    Private Sub restoreToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RestoreToolStripMenuItem.Click
         ' Show the window when the menu item is selected.
 
         If Me.WindowState <> FormWindowState.Minimized Then
@@ -348,13 +348,13 @@ Partial Public Class frmMain
             ' again; the calls here keep the menu correct on their own.
             Me.Hide()
             Me.WindowState = FormWindowState.Minimized
-            RestoreToolStripMenuIteToolStripMenuItem.Text = "Restore"
+            RestoreToolStripMenuItem.Text = "Restore"
 
         Else
             Me.Show()
             Me.WindowState = FormWindowState.Normal
 
-            RestoreToolStripMenuIteToolStripMenuItem.Text = "Minimize"
+            RestoreToolStripMenuItem.Text = "Minimize"
         End If
 
 

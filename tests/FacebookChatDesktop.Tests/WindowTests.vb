@@ -41,7 +41,7 @@ Public Class WindowTests
 
                    Ui.Click(form.pbMinimize)
                    Assert.True(Ui.WaitFor(Function() Not form.Visible))
-                   Assert.Equal("Restore", form.RestoreToolStripMenuIteToolStripMenuItem.Text)
+                   Assert.Equal("Restore", form.RestoreToolStripMenuItem.Text)
                    form.WindowState = FormWindowState.Normal
                    Ui.Click(form.pbClose)
                    Assert.True(form.IsDisposed)
@@ -53,17 +53,17 @@ Public Class WindowTests
         Ui.Run(Sub()
                    Dim form As frmMain = Ui.Main()
                    form.Show()
-                   form.RestoreToolStripMenuIteToolStripMenuItem.PerformClick()
+                   form.RestoreToolStripMenuItem.PerformClick()
                    Assert.False(form.Visible)
-                   Assert.Equal("Restore", form.RestoreToolStripMenuIteToolStripMenuItem.Text)
+                   Assert.Equal("Restore", form.RestoreToolStripMenuItem.Text)
                    Ui.Raise(form.trayNotifyIcon, "OnDoubleClick", EventArgs.Empty)
                    Assert.True(form.Visible)
 
                    Ui.Click(form.pbMinimize)
                    Assert.True(Ui.WaitFor(Function() Not form.Visible))
-                   form.RestoreToolStripMenuIteToolStripMenuItem.PerformClick()
+                   form.RestoreToolStripMenuItem.PerformClick()
                    Assert.True(Ui.WaitFor(Function() form.Visible AndAlso form.WindowState = FormWindowState.Normal))
-                   Assert.Equal("Minimize", form.RestoreToolStripMenuIteToolStripMenuItem.Text)
+                   Assert.Equal("Minimize", form.RestoreToolStripMenuItem.Text)
 
                    form.AlwaysOnTopToolStripMenuItem.PerformClick()
                    Assert.True(form.TopMost)
@@ -73,7 +73,7 @@ Public Class WindowTests
                    form.AboutFacebookIntoDesktopToolStripMenuItem.PerformClick()
                    Assert.Single(Application.OpenForms.OfType(Of AboutBox)())
 
-                   form.CloseToolStripMenuItemToolStripMenuItem.PerformClick()
+                   form.CloseToolStripMenuItem.PerformClick()
                    Assert.True(Ui.WaitFor(Function() Application.OpenForms.Count = 0))
                End Sub)
     End Sub
