@@ -55,7 +55,7 @@ Public Class frmChat
     End Sub
 
     Public Sub IncomingMessage(ByVal msg As agsXMPP.protocol.client.Message)
-        'This view the message thats is received by Form1
+        'This view the message thats is received
         Me.rtfChat.SelectionColor = Color.Red
         Me.rtfChat.AppendText(_nickname & ": ")
         Me.rtfChat.SelectionColor = Color.Black

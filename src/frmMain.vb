@@ -130,7 +130,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Apart from "online", each item is a ShowType name that cboStatus_SelectedValueChanged
         ' turns back into the enum with Enum.Parse, so these texts must match the enum names
@@ -304,7 +304,7 @@ Partial Public Class frmMain
     ''' Minimizing hides the window so it lives only in the tray; the tray menu caption follows the
     ''' state either way.
     ''' </summary>
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If FormWindowState.Minimized = Me.WindowState Then
 
             Me.Hide()
@@ -846,7 +846,7 @@ Partial Public Class frmMain
         ' We want to flash the systray item
 
         f.cbSize = System.Runtime.InteropServices.Marshal.SizeOf(f)
-        f.hwnd = Me.Handle  'pass in the handle to your Form1
+        f.hwnd = Me.Handle  'pass in the handle to this form
         f.dwFlags = FLASHW_ALL  'specify that you want to flash both the caption of the form and the task bar.
         f.dwTimeout = 1000  'the length of time in milliseconds between flash
         FlashWindowEx(f)  'send the message to Windows
@@ -862,7 +862,7 @@ Partial Public Class frmMain
         Dim f As FLASHWINFO = New FLASHWINFO()
 
         f.cbSize = System.Runtime.InteropServices.Marshal.SizeOf(f)
-        f.hwnd = Me.Handle  'pass in the handle to your Form1
+        f.hwnd = Me.Handle  'pass in the handle to this form
         f.dwFlags = FLASHW_STOP  'specify that you want to stop flashing the caption.
         f.dwTimeout = 1000  'the length of time in milliseconds between flash
         FlashWindowEx(f)  'send the message to Windows

@@ -14,7 +14,7 @@ Public Class frmSettings
     ''' Holds Maximized only when Load un-maximized the caller; otherwise it stays at the default
     ''' Normal, which FormClosed then restores.
     ''' </summary>
-    Private callingFormSize As FormWindowState
+    Private callingFormState As FormWindowState
 
     Private Sub Sacuvaj()
         'Always on Top
@@ -70,7 +70,7 @@ Public Class frmSettings
 
     Private Sub frmSettings_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         If Not callingForm Is Nothing Then
-            callingForm.WindowState = callingFormSize
+            callingForm.WindowState = callingFormState
         End If
     End Sub
 
@@ -78,7 +78,7 @@ Public Class frmSettings
         If Not callingForm Is Nothing Then
             ' Only a maximized caller is changed to Normal while this form is open.
             If callingForm.WindowState = FormWindowState.Maximized Then
-                callingFormSize = callingForm.WindowState
+                callingFormState = callingForm.WindowState
                 callingForm.WindowState = FormWindowState.Normal
             End If
         End If
