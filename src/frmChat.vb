@@ -50,7 +50,7 @@ Public Class frmChat
         Me.rtfChat.AppendText("Me: ")
         Me.rtfChat.SelectionColor = Color.Black
         Me.rtfChat.AppendText(msg.Body)
-        Me.rtfChat.AppendText(Chr(13) & Chr(10))
+        Me.rtfChat.AppendText(vbCrLf)
 
     End Sub
 
@@ -60,7 +60,7 @@ Public Class frmChat
         Me.rtfChat.AppendText(_nickname & ": ")
         Me.rtfChat.SelectionColor = Color.Black
         Me.rtfChat.AppendText(msg.Body)
-        Me.rtfChat.AppendText(Chr(13) & Chr(10))
+        Me.rtfChat.AppendText(vbCrLf)
 
         Dim MsgNoticed As Boolean = False
 

@@ -47,7 +47,7 @@ Partial Public Class frmMain
     ''' FLASHW_ALL is FLASHW_CAPTION Or FLASHW_TRAY, so &amp;H1 Or &amp;H2 gives &amp;H3;
     ''' FLASHW_STOP is zero, so no flag bits are set.
     ''' </summary>
-    Const FLASHW_ALL As Integer = &H3
+    Const FLASHW_ALL As Integer = FLASHW_CAPTION Or FLASHW_TRAY
     Const FLASHW_STOP As Integer = &H0
 
 #End Region
@@ -552,9 +552,6 @@ Partial Public Class frmMain
         Dim itm As ListViewItem = Me.GetSelectedListViewItem()
 
         If itm IsNot Nothing Then
-            Dim iq As New agsXMPP.protocol.iq.roster.RosterIq()
-            iq.Type = IqType.set
-
             ' The list item is not removed here; it goes when the server's roster push with
             ' subscription "remove" reaches XmppCon_OnRosterItem.
             XmppCon.RosterManager.RemoveRosterItem(New Jid(CStr(itm.Tag)))
